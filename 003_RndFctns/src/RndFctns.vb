@@ -17,7 +17,7 @@ Public Module RndFctns
     End Function
 
     Public Function delRunKey(ByVal key As String) As Boolean
-        Dim rk As RegistryKey = Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run\", True)
+        Dim rk As RegistryKey = Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run", True)
         ' DeleteValue throws when the value is absent, so True means the entry was removed.
         rk.DeleteValue(key)
         Return True
