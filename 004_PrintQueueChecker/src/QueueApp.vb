@@ -86,7 +86,8 @@ Public Class QueueApp
     ''' Finds the plugins in the program's folder, then hands each new one this host and initilises it
     ''' </summary>
     Public Sub initilisePlugins()
-        Big.Plugins.findPlugins(Application.StartupPath)
+        'the program's folder: Application.StartupPath, unless another program (a test host) loaded this one
+        Big.Plugins.findPlugins(AppDomain.CurrentDomain.BaseDirectory)
         For Each p As Types.AvailablePlugin In Big.Plugins.AvailablePlugins
             If p.Instance.Host Is Nothing Then
                 p.Instance.Host = Me
