@@ -27,16 +27,17 @@ Public Class QueueAppTests
     Public Sub PrintRunsTheProgramOnceWithTheMatchingDocumentsAndClearsTheirShortcuts()
         Dim printed As String = IO.Path.Combine(docs, "printed.txt")
         Dim script As String = IO.Path.Combine(docs, "record.sh")
-        IO.File.WriteAllText(script, "printf '%s\n' ""$@"" > " & printed & ".part && mv " & printed & ".part " & printed & vbLf)
+        'each run adds its arguments and a closing line
+        IO.File.WriteAllText(script, "printf '%s\n' ""$@"" --- >> " & printed & vbLf)
         storeSettings("/bin/sh " & script)
         queueDocuments("a.odt", "b.odt", "c.txt")
 
         app.PrintItem.PerformClick()
 
-        Assert.True(waitFor(Function() IO.File.Exists(printed), 10))
+        Assert.True(waitFor(Function() IO.File.Exists(printed) AndAlso IO.File.ReadAllText(printed).EndsWith("---" & vbLf), 10))
         Dim args() As String = IO.File.ReadAllLines(printed)
         Array.Sort(args)
-        Assert.Equal(New String() {IO.Path.Combine(docs, "a.odt"), IO.Path.Combine(docs, "b.odt")}, args)
+        Assert.Equal(New String() {"---", IO.Path.Combine(docs, "a.odt"), IO.Path.Combine(docs, "b.odt")}, args)
         Assert.Equal(New String() {IO.Path.Combine(queue, "c.txt.lnk")}, IO.Directory.GetFiles(queue))
     End Sub
 
