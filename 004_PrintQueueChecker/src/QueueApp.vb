@@ -67,7 +67,8 @@ Public Class QueueApp
     ''' </summary>
     ''' <returns>Nothing where no plugin is chosen or it is not installed</returns>
     Private Function selectedPlugin() As PluginInterface.IPlugin
-        initilisePlugins()
+        'after destroyPlugins, or on the first call
+        If Big.Plugins.AvailablePlugins.Count = 0 Then initilisePlugins()
         Dim p As Types.AvailablePlugin = Big.Plugins.AvailablePlugins.Find(getKey("pluginSelect"))
         If p Is Nothing Then Return Nothing
         Return p.Instance
@@ -78,8 +79,10 @@ Public Class QueueApp
     ''' </summary>
     Public Function getFileFilter() As String
         Dim plugin As PluginInterface.IPlugin = selectedPlugin()
-        If plugin Is Nothing OrElse plugin.FileFilter = Nothing Then Return "*"
-        Return plugin.FileFilter
+        Dim filter As String = Nothing
+        If plugin IsNot Nothing Then filter = plugin.FileFilter
+        If filter = Nothing Then Return "*"
+        Return filter
     End Function
 
     ''' <summary>
