@@ -65,11 +65,12 @@ Public Class QueueAppTests
     End Sub
 
     ''' <summary>
-    ''' A zip document in docs holding a 4x6 picture under entry
+    ''' A zip document in docs holding a 4x6 picture under entry, stored uncompressed as a
+    ''' document may hold it
     ''' </summary>
     Private Sub writeOdf(ByVal name As String, ByVal entry As String)
         Using zip As New ICSharpCode.SharpZipLib.Zip.ZipOutputStream(IO.File.Create(IO.Path.Combine(docs, name))), picture As New Drawing.Bitmap(4, 6)
-            zip.PutNextEntry(New ICSharpCode.SharpZipLib.Zip.ZipEntry(entry))
+            zip.PutNextEntry(New ICSharpCode.SharpZipLib.Zip.ZipEntry(entry) With {.CompressionMethod = ICSharpCode.SharpZipLib.Zip.CompressionMethod.Stored})
             picture.Save(zip, Drawing.Imaging.ImageFormat.Png)
         End Using
     End Sub

@@ -14,25 +14,26 @@ Public Class IntegPrintFuncs
 
         Try
             Dim idx As Integer
-            Dim bin As ZipFile = New ZipFile(filename)
-            Dim infile As ICSharpCode.SharpZipLib.Zip.Compression.Streams.InflaterInputStream
+            Using bin As ZipFile = New ZipFile(filename)
+                Dim infile As IO.Stream
 
-            ' A case-insensitive match; -1 means no thumbnail, so nothing is shown. A file that is
-            ' not a zip archive ends in the empty Catch.
-            idx = bin.FindEntry("thumbnails/thumbnail.png", True)
-            If idx >= 0 Then
-                infile = bin.GetInputStream(bin.EntryByIndex(idx))
+                ' A case-insensitive match; -1 means no thumbnail, so nothing is shown. A file that is
+                ' not a zip archive ends in the empty Catch.
+                idx = bin.FindEntry("thumbnails/thumbnail.png", True)
+                If idx >= 0 Then
+                    infile = bin.GetInputStream(bin.EntryByIndex(idx))
 
-                Dim myImageForm As OOoPlugin.miniThing = New miniThing
-                ' The form loads at opacity 0 and fades in, so the image is set while it is still
-                ' invisible.
-                myImageForm.Show()
-                Dim imager As Bitmap = Image.FromStream(infile)
-                myImageForm.Image.Image = imager
+                    Dim myImageForm As OOoPlugin.miniThing = New miniThing
+                    ' The form loads at opacity 0 and fades in, so the image is set while it is still
+                    ' invisible.
+                    myImageForm.Show()
+                    Dim imager As Bitmap = New Bitmap(Image.FromStream(infile))
+                    myImageForm.Image.Image = imager
 
-                myImageForm = Nothing
-                imager = Nothing
-            End If
+                    myImageForm = Nothing
+                    imager = Nothing
+                End If
+            End Using
         Catch ex As Exception
         End Try
     End Sub

@@ -17,10 +17,11 @@ Public Module RndFctns
     End Function
 
     Public Function delRunKey(ByVal key As String) As Boolean
-        Dim rk As RegistryKey = Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run", True)
-        ' DeleteValue throws when the value is absent, so True means the entry was removed.
-        rk.DeleteValue(key)
-        Return True
+        Using rk As RegistryKey = Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run", True)
+            ' DeleteValue throws when the value is absent, so True means the entry was removed.
+            rk.DeleteValue(key)
+            Return True
+        End Using
     End Function
 
     Public Function setRunKey(ByVal key As String, ByVal value As String) As Boolean
