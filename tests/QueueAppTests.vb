@@ -76,7 +76,7 @@ Public Class QueueAppTests
     End Sub
 
     Private Function previews() As Form()
-        Return Application.OpenForms.OfType(Of OOoPlugin.miniThing).ToArray()
+        Return Application.OpenForms.OfType(Of OOoPlugin.ThumbnailPreview).ToArray()
     End Function
 
     <Fact>

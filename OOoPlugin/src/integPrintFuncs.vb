@@ -14,16 +14,16 @@ Public Class IntegPrintFuncs
 
         Try
             Dim idx As Integer
-            Using bin As ZipFile = New ZipFile(filename)
+            Using archive As ZipFile = New ZipFile(filename)
                 Dim infile As IO.Stream
 
                 ' A case-insensitive match; -1 means no thumbnail, so nothing is shown. A file that is
                 ' not a zip archive ends in the empty Catch.
-                idx = bin.FindEntry("thumbnails/thumbnail.png", True)
+                idx = archive.FindEntry("thumbnails/thumbnail.png", True)
                 If idx >= 0 Then
-                    infile = bin.GetInputStream(bin.EntryByIndex(idx))
+                    infile = archive.GetInputStream(archive.EntryByIndex(idx))
 
-                    Dim myImageForm As OOoPlugin.miniThing = New miniThing
+                    Dim myImageForm As New ThumbnailPreview
                     ' The form loads at opacity 0 and fades in, so the image is set while it is still
                     ' invisible.
                     myImageForm.Show()

@@ -36,7 +36,7 @@ Public Class Options
             End If
         End If
 
-        For Each p As Types.AvailablePlugin In Big.Plugins.AvailablePlugins
+        For Each p As Types.AvailablePlugin In Globals.Plugins.AvailablePlugins
             pluginList.Items.Add(p.Instance.Name)
         Next
 
@@ -96,9 +96,9 @@ Public Class Options
         ' Removes the previous plugin's panel before the new one is added.
         Panel1.Controls.Clear()
 
-        Big.Plugins.findPlugins(Application.StartupPath)
+        Globals.Plugins.findPlugins(Application.StartupPath)
 
-        Dim p As Types.AvailablePlugin = Big.Plugins.AvailablePlugins.Find(pluginList.SelectedItem.ToString())
+        Dim p As Types.AvailablePlugin = Globals.Plugins.AvailablePlugins.Find(pluginList.SelectedItem.ToString())
 
         ' Fill makes the plugin interface take the panel's 400x100 area.
         p.Instance.MainInterface.Dock = DockStyle.Fill

@@ -1,7 +1,7 @@
 ''' <summary>
 ''' Holds the program's one Plugins instance, shared by QueueApp and Options
 ''' </summary>
-Public Module Big
+Public Module Globals
     Public Plugins As New PrintQueueChecker.Plugins
 End Module
 

@@ -68,8 +68,8 @@ Public Class QueueApp
     ''' <returns>Nothing where no plugin is chosen or it is not installed</returns>
     Private Function selectedPlugin() As PluginInterface.IPlugin
         'after destroyPlugins, or on the first call
-        If Big.Plugins.AvailablePlugins.Count = 0 Then initilisePlugins()
-        Dim p As Types.AvailablePlugin = Big.Plugins.AvailablePlugins.Find(getKey("pluginSelect"))
+        If Globals.Plugins.AvailablePlugins.Count = 0 Then initilisePlugins()
+        Dim p As Types.AvailablePlugin = Globals.Plugins.AvailablePlugins.Find(getKey("pluginSelect"))
         If p Is Nothing Then Return Nothing
         Return p.Instance
     End Function
@@ -90,8 +90,8 @@ Public Class QueueApp
     ''' </summary>
     Public Sub initilisePlugins()
         'the program's folder: Application.StartupPath, unless another program (a test host) loaded this one
-        Big.Plugins.findPlugins(AppDomain.CurrentDomain.BaseDirectory)
-        For Each p As Types.AvailablePlugin In Big.Plugins.AvailablePlugins
+        Globals.Plugins.findPlugins(AppDomain.CurrentDomain.BaseDirectory)
+        For Each p As Types.AvailablePlugin In Globals.Plugins.AvailablePlugins
             If p.Instance.Host Is Nothing Then
                 p.Instance.Host = Me
                 p.Instance.initilise()
@@ -103,7 +103,7 @@ Public Class QueueApp
     ''' Drops the plugins found, so that the next initilisePlugins makes new ones
     ''' </summary>
     Public Sub destroyPlugins()
-        Big.Plugins.AvailablePlugins.Clear()
+        Globals.Plugins.AvailablePlugins.Clear()
     End Sub
 
     Public Function getPluginKey(ByVal plugin As PluginInterface.IPlugin, ByVal keyname As String) As String Implements PluginInterface.IPluginHost.getPluginKey

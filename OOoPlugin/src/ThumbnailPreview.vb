@@ -1,5 +1,5 @@
-Public NotInheritable Class miniThing
-    Private Sub SplashScreen1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+Public NotInheritable Class ThumbnailPreview
+    Private Sub ThumbnailPreview_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Opacity = 0
         ' Offsets from the primary screen's bottom-right corner, overriding CenterScreen; on
         ' 1920x1080 this gives Left 1797, Top 777.
