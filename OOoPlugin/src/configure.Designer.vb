@@ -111,9 +111,6 @@ Partial Class Configure
         Me.PerformLayout()
 
     End Sub
-    Friend WithEvents TableLayoutPanel1 As System.Windows.Forms.TableLayoutPanel
-    Friend WithEvents OK_Button As System.Windows.Forms.Button
-    Friend WithEvents Cancel_Button As System.Windows.Forms.Button
     Friend WithEvents FilenameFilter As System.Windows.Forms.Label
     Friend WithEvents fileFilterBx As System.Windows.Forms.TextBox
     Friend WithEvents PrintQueueProg As System.Windows.Forms.Label
