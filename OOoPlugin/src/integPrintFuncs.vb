@@ -6,8 +6,6 @@ Public Class IntegPrintFuncs
     Private myMainInterface As System.Windows.Forms.UserControl = New OOoPlugin.Configure
 
     Public Sub initilise() Implements PluginInterface.IPlugin.initilise
-        Dim printProgPath As String = myHost.getPluginKey(Me, "printProgPath")
-        Dim fileFilterText As String = myHost.getPluginKey(Me, "fileFilter")
     End Sub
 
     Public Sub visualise(ByVal filename As String) Implements PluginInterface.IPlugin.visualise
@@ -27,11 +25,7 @@ Public Class IntegPrintFuncs
                     ' The form loads at opacity 0 and fades in, so the image is set while it is still
                     ' invisible.
                     myImageForm.Show()
-                    Dim imager As Bitmap = New Bitmap(Image.FromStream(infile))
-                    myImageForm.Image.Image = imager
-
-                    myImageForm = Nothing
-                    imager = Nothing
+                    myImageForm.Image.Image = New Bitmap(Image.FromStream(infile))
                 End If
             End Using
         Catch ex As Exception
@@ -58,7 +52,7 @@ Public Class IntegPrintFuncs
 
                 ' filelist is late bound, so length and indexing are resolved at run time.
                 While loop1 < filelist.length
-                    command = command & " " & Chr(34) & filelist(loop1) & Chr(34)
+                    command = command & " " & ControlChars.Quote & filelist(loop1) & ControlChars.Quote
                     loop1 = loop1 + 1
                 End While
 
@@ -68,7 +62,7 @@ Public Class IntegPrintFuncs
 
             Else
                 'Open the document with the file name.
-                command = command & " " & Chr(34) & filename & Chr(34)
+                command = command & " " & ControlChars.Quote & filename & ControlChars.Quote
             End If
 
             ' Shell does not wait, so True means started, not printed.
@@ -104,8 +98,7 @@ Public Class IntegPrintFuncs
             myHost = value
 
             ' This cast holds because myMainInterface is always a Configure.
-            Dim configInterface As Configure = myMainInterface
-            configInterface.Plugin = Me
+            CType(myMainInterface, Configure).Plugin = Me
 
         End Set
     End Property

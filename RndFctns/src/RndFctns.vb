@@ -42,8 +42,7 @@ Public Module RndFctns
     End Function
 
     Public Function getRunKey(ByVal key As String) As String
-        Dim value As String = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Microsoft\Windows\CurrentVersion\Run", key, Nothing)
-        Return value
+        Return My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Microsoft\Windows\CurrentVersion\Run", key, Nothing)
     End Function
 
     Public Function GetFileName(ByVal FileName As String) As String
